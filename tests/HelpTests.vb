@@ -30,4 +30,16 @@ Public Class HelpTests
         Assert.StartsWith("http", strUpdateURL)
     End Sub
 
+    <Fact>
+    Public Sub End_and_File_End_close_the_main_window()
+        TestUI.With_Main(Sub(frm, objDialogs)
+                             frm.cmdEnd.PerformClick()
+                             Assert.True(frm.IsDisposed)
+                         End Sub)
+        TestUI.With_Main(Sub(frm, objDialogs)
+                             frm.mnuFileEnd.PerformClick()
+                             Assert.True(frm.IsDisposed)
+                         End Sub)
+    End Sub
+
 End Class

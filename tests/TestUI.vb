@@ -46,10 +46,11 @@ Friend Module TestUI
     End Sub
 
     ''' <summary>Starts frmMain as the program does (through the trial dialog), then runs body.</summary>
-    Friend Sub With_Main(body As Action(Of frmMain, Dialogs))
-        Use_StandIn_Settings()
+    Friend Sub With_Main(body As Action(Of frmMain, Dialogs), Optional answer As Action(Of Form) = Nothing, Optional blnSettings As Boolean = True)
+        If blnSettings Then Use_StandIn_Settings()
         Run(Sub()
                 Using objDialogs As New Dialogs, frm As New frmMain
+                    objDialogs.Answer = If(answer, objDialogs.Answer)
                     frm.Show()
                     body(frm, objDialogs)
                 End Using
