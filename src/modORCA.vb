@@ -107,6 +107,8 @@ Module modORCA
     Public Function ORCA_Get_Ka_Data() As Integer
         Dim intCount As Integer = 0
 
+        ReDim strORCAKaCode(0)
+        ReDim strORCAKaName(0)
         NpgsqlCmd.Parameters.Clear()
         NpgsqlCmd.Parameters.AddWithValue("kanricd", "1005")
         Execute_QueryNpgSQL("SELECT kbncd, kanritbl FROM tbl_syskanri WHERE kanricd = @kanricd ORDER BY kbncd", 1)
