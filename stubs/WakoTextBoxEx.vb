@@ -1,23 +1,9 @@
-' Stand-in for the outside text box control WakoTextBoxEx, which can't be had:
-' a TextBox whose back colour is OnBackColor while it has the focus and OutBackColor otherwise.
+' Stand-in for the outside text box control WakoTextBoxEx, which can't be had: it does the same
+' as the GarrolioTextBoxEx stand-in (back colour OnBackColor with the focus, OutBackColor without).
 Namespace WakoTextBoxEx
 
     Public Class WakoTextBoxEx
-        Inherits TextBox
-
-        Public Property OnBackColor As System.Drawing.Color
-        Public Property OutBackColor As System.Drawing.Color
-
-        Protected Overrides Sub OnEnter(e As EventArgs)
-            Me.BackColor = OnBackColor
-            MyBase.OnEnter(e)
-        End Sub
-
-        Protected Overrides Sub OnLeave(e As EventArgs)
-            Me.BackColor = OutBackColor
-            MyBase.OnLeave(e)
-        End Sub
-
+        Inherits Global.GarrolioTextBoxEx.GarrolioTextBoxEx
     End Class
 
 End Namespace
