@@ -41,11 +41,12 @@ Public Class frmKaniPass
         Return intFreeDay - (Date.Today - dteFirst).Days
     End Function
 
+    ''' <summary>
+    ''' 試用を続ける（残り日数がある時だけ押せる）
+    ''' </summary>
     Private Sub cmdTrial_Click(sender As Object, e As EventArgs) Handles cmdTrial.Click
-        If Get_TrialDays() > 0 Then
-            intUserComplet = 0
-            Me.Close()
-        End If
+        intUserComplet = 0
+        Me.Close()
     End Sub
 
     ''' <summary>
