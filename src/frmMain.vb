@@ -317,37 +317,11 @@ Public Class frmMain
 
             If optAND.Checked = True Then
 
-                strWKJoubun = " (" & strWKByomei1
-                If strWKByomei2.Length > 0 Then
-                    strWKJoubun = strWKJoubun & " AND " & strWKByomei2
-                    If strWKByomei3.Length > 0 Then
-                        strWKJoubun = strWKJoubun & " AND " & strWKByomei3
-                        If strWKByomei4.Length > 0 Then
-                            strWKJoubun = strWKJoubun & " AND " & strWKByomei4
-                            If strWKByomei5.Length > 0 Then
-                                strWKJoubun = strWKJoubun & " AND " & strWKByomei5
-                            End If
-                        End If
-                    End If
-                End If
-                strWKJoubun = strWKJoubun & ")"
+                strWKJoubun = " (" & String.Join(" AND ", Array.FindAll({strWKByomei1, strWKByomei2, strWKByomei3, strWKByomei4, strWKByomei5}, Function(s) s.Length > 0)) & ")"
 
             ElseIf optOR.Checked = True Then
 
-                strWKJoubun = " (" & strWKByomei1
-                If strWKByomei2.Length > 0 Then
-                    strWKJoubun = strWKJoubun & " OR " & strWKByomei2
-                    If strWKByomei3.Length > 0 Then
-                        strWKJoubun = strWKJoubun & " OR " & strWKByomei3
-                        If strWKByomei4.Length > 0 Then
-                            strWKJoubun = strWKJoubun & " OR " & strWKByomei4
-                            If strWKByomei5.Length > 0 Then
-                                strWKJoubun = strWKJoubun & " OR " & strWKByomei5
-                            End If
-                        End If
-                    End If
-                End If
-                strWKJoubun = strWKJoubun & ")"
+                strWKJoubun = " (" & String.Join(" OR ", Array.FindAll({strWKByomei1, strWKByomei2, strWKByomei3, strWKByomei4, strWKByomei5}, Function(s) s.Length > 0)) & ")"
 
             End If
 

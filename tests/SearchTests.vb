@@ -30,6 +30,17 @@ Public Class SearchTests
                              frm.cmbByomei2.Text = "最後一致"
                              Assert.Equal({"00001:急性胃炎"}, TestUI.Search(frm))
 
+                             ' An empty field between filled ones is passed over
+                             frm.txtByomei3.Text = frm.txtByomei2.Text
+                             frm.cmbByomei3.Text = "最後一致"
+                             frm.txtByomei2.Text = ""
+                             Assert.Equal({"00001:急性胃炎"}, TestUI.Search(frm))
+                             frm.txtByomei1.Text = ""
+                             Assert.Equivalent({"00003:慢性胃炎", "00001:急性胃炎"}, TestUI.Search(frm), strict:=True)
+                             frm.txtByomei1.Text = "急性"
+                             frm.txtByomei2.Text = frm.txtByomei3.Text
+                             frm.txtByomei3.Text = ""
+
                              frm.optOR.Checked = True
                              Assert.Equivalent({"00003:慢性胃炎", "00010:急性上気道炎", "00001:急性胃炎", "00001:急性上気道炎"}, TestUI.Search(frm), strict:=True)
 
