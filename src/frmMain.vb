@@ -79,6 +79,8 @@ Public Class frmMain
         If System.IO.File.Exists(strFileName) Then
             If MessageBox.Show("同一名のファイルがあります。削除後に実施しますか？", "削除確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 System.IO.File.Delete(strFileName)
+            Else
+                Exit Sub
             End If
         End If
 
@@ -450,7 +452,7 @@ Public Class frmMain
 
         Catch oExcept As Exception
 
-            If oExcept.Message.IndexOf("接続の確立に失敗") > 0 Then
+            If oExcept.Message.IndexOf("接続の確立に失敗") >= 0 Then
                 MessageBox.Show("ORCAに接続できません。", "ORCA接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 NpgsqlConnOpen = False
             Else
@@ -757,7 +759,7 @@ Public Class frmMain
 
         Dim strData As String = ""
 
-        Dim objCSVFile As Microsoft.VisualBasic.FileIO.TextFieldParser
+        Dim objCSVFile As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Dim strICDFile As String
         Dim aryList() As String
 
@@ -782,6 +784,8 @@ Public Class frmMain
         Catch ex As Exception
             Return (1)
 
+        Finally
+            If objCSVFile IsNot Nothing Then objCSVFile.Close()
         End Try
 
         Return (0)
@@ -803,7 +807,7 @@ Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Function
