@@ -6,7 +6,7 @@ Public Class frmByomei
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim index As Integer
-        Dim strCodeNo As String
+        Dim strByomei As String
 
 
         ' With no rows there is nothing to copy, so the dialog stays open instead of closing.
@@ -19,10 +19,10 @@ Public Class frmByomei
                 index = .CurrentCellAddress.Y
                 ' Column 1 holds the disease name filled by Set_Data, so the name, not the code,
                 ' is what gets copied back.
-                strCodeNo = .Rows(index).Cells(1).Value.ToString.Trim
+                strByomei = .Rows(index).Cells(1).Value.ToString.Trim
             End With
 
-            objMotoByomei.Text = strCodeNo
+            objMotoByomei.Text = strByomei
         Catch ex As Exception
         End Try
 
@@ -39,14 +39,14 @@ Public Class frmByomei
             strTmp = " WHERE byomei Like '%" & Me.txtSByomei.Text.Replace("'", "''") & "%'"
         End If
 
-        Dim res As Integer = Set_Data(wsql & strTmp & " Order BY byomeikana")
+        Set_Data(wsql & strTmp & " Order BY byomeikana")
     End Sub
 
     Private Sub frmByomei_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Icon = frmMain.Icon
 
-        Dim res As Integer = Set_Grid()
+        Set_Grid()
 
     End Sub
 
@@ -66,12 +66,11 @@ Public Class frmByomei
                 .Visible = True
             End With
 
-            Dim ret As Integer = Execute_QueryNpgSQL(strWSQL, 1)
+            Execute_QueryNpgSQL(strWSQL, 1)
 
             Cursor.Current = Cursors.WaitCursor
             If NpgsqlDataRdr IsNot Nothing AndAlso NpgsqlDataRdr.HasRows Then
                 Dim index As Integer = -1
-                Dim idx As Integer = 0
                 With Me.dgvData
                     While NpgsqlDataRdr.Read
                         index += 1
@@ -95,8 +94,6 @@ Public Class frmByomei
     End Function
 
     Private Function Set_Grid() As Integer
-        Dim FuncName As String = ""
-
         Dim ret As Integer = -1
 
         Try
