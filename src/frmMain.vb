@@ -13,38 +13,28 @@ Public Class frmMain
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub cmdByomei1_Click(sender As System.Object, e As System.EventArgs) Handles cmdByomei1.Click
-        Dim i As Integer
-
         intNowByomeiNumber = 1
-        i = Show_Byomei()
+        Show_Byomei()
 
     End Sub
     Private Sub cmdByomei2_Click(sender As System.Object, e As System.EventArgs) Handles cmdByomei2.Click
-        Dim i As Integer
-
         intNowByomeiNumber = 2
-        i = Show_Byomei()
+        Show_Byomei()
 
     End Sub
     Private Sub cmdByomei3_Click(sender As System.Object, e As System.EventArgs) Handles cmdByomei3.Click
-        Dim i As Integer
-
         intNowByomeiNumber = 3
-        i = Show_Byomei()
+        Show_Byomei()
 
     End Sub
     Private Sub cmdByomei4_Click(sender As System.Object, e As System.EventArgs) Handles cmdByomei4.Click
-        Dim i As Integer
-
         intNowByomeiNumber = 4
-        i = Show_Byomei()
+        Show_Byomei()
 
     End Sub
     Private Sub cmdByomei5_Click(sender As System.Object, e As System.EventArgs) Handles cmdByomei5.Click
-        Dim i As Integer
-
         intNowByomeiNumber = 5
-        i = Show_Byomei()
+        Show_Byomei()
 
     End Sub
 
@@ -103,14 +93,12 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub cmdPrint_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrint.Click
 
-        Dim intRtn As Integer
-
         If dgvData.Rows.Count = 0 Then
             MessageBox.Show("検索を行って実行して下さい。", "病名検索発行不可", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
-        intRtn = DGV2EXCEL(XlsReportCtrl1, dgvData, Get_AppPath2() & "\病名検索.xls", "病名検索", 50)
+        DGV2EXCEL(XlsReportCtrl1, dgvData, Get_AppPath2() & "\病名検索.xls", "病名検索", 50)
 
     End Sub
 
@@ -122,14 +110,10 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub cmdSearch_Click(sender As System.Object, e As System.EventArgs) Handles cmdSearch.Click
 
-        Dim intRet As Integer
-
         Dim strSQLPatient As String
         Dim strSQLJoinInf As String
         Dim strWKWhere As String
         Dim strWKOrder As String
-        Dim intJyoui As Integer
-        Dim intCount As Integer
         Dim strWKByomei1 As String
         Dim strWKByomei2 As String
         Dim strWKByomei3 As String
@@ -145,10 +129,8 @@ Public Class frmMain
         strSQLJoinInf = " FROM ((tbl_ptinf INNER JOIN tbl_ptnum ON tbl_ptinf.ptid = tbl_ptnum.ptid) INNER JOIN tbl_ptbyomei ON tbl_ptinf.ptid = tbl_ptbyomei.ptid) " & _
                         "LEFT JOIN tbl_byomei ON tbl_ptbyomei.khnbyomeicd = tbl_byomei.byomeicd"
         strWKWhere = ""
-        intJyoui = 0
         strWKOrder = ""
         strWKJoubun = ""
-        intCount = 0
         ' 病名の文字列
         strWKByomei1 = ""
         strWKByomei2 = ""
@@ -348,16 +330,12 @@ Public Class frmMain
         End If
 
         ' SQL文発行
-        intRet = Set_Data(strSQLPatient & strSQLJoinInf & strWKWhere & strWKOrder)
+        Set_Data(strSQLPatient & strSQLJoinInf & strWKWhere & strWKOrder)
 
     End Sub
 
     Private Sub dgvData_SelectionChanged(sender As Object, e As System.EventArgs) Handles dgvData.SelectionChanged
         '一覧グリッドのカーソルが移動した
-        Dim i As Integer
-        Dim intLinNum As Integer = -1
-        Dim strPtnum As String = ""
-
         Try
 
         Catch ex As Exception
@@ -372,7 +350,6 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub frmMain_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        Dim intRtn As Integer
         ' 簡易パス
         Dim frmKaniPass As frmKaniPass
 
@@ -391,7 +368,7 @@ Public Class frmMain
             txtEDay5.Value = Date.Today
             txtICDSDay.Value = Date.Today
             txtICDEDay.Value = Date.Today
-            intRtn = Get_Sys_ORCA2()
+            Get_Sys_ORCA2()
 
             mnuHelpManual.Enabled = System.IO.File.Exists(Get_AppPath2() & "\manual.pdf")
 
@@ -437,12 +414,12 @@ Public Class frmMain
             NpgsqlConn.Open()
 
             ' 一覧グリッドの定義
-            intRtn = Set_Grid()
+            Set_Grid()
 
-            intRtn = Set_ICD10()
+            Set_ICD10()
 
             ' ORCA診療科情報
-            intRtn = Set_Ka_Data()
+            Set_Ka_Data()
 
             cmbByomei1.Text = "先頭一致"
             cmbByomei2.Text = "先頭一致"
@@ -495,17 +472,14 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuHelpVerUp_Click(sender As System.Object, e As System.EventArgs) Handles mnuHelpVerUp.Click
-        Dim intRet As Integer = 0
         strUpdateURL = "http://www.vendor.example/update/ORCA_Byomei_Search.html"
 
-        intRet = Auto_Update()
+        Auto_Update()
 
     End Sub
 
     Private Function Set_Data(strWSQL As String) As Integer
 
-        Dim intRet As Integer
-        Dim intRtn As Integer
         Dim intRow As Integer
         Dim strWKData As String
         Dim i As Integer
@@ -532,13 +506,12 @@ Public Class frmMain
 
             End With
 
-            intRet = Execute_QueryNpgSQL(strWSQL, 1)
+            Execute_QueryNpgSQL(strWSQL, 1)
 
             Cursor.Current = Cursors.WaitCursor
 
             If NpgsqlDataRdr IsNot Nothing AndAlso NpgsqlDataRdr.HasRows Then
                 intRow = -1
-                intRtn = 0
                 With dgvData
 
                     Do While NpgsqlDataRdr.Read()
@@ -631,7 +604,6 @@ Public Class frmMain
 
     Private Function Set_Grid() As Integer
         Dim i As Integer
-        Dim strData As String = ""
 
         Try
 
@@ -757,8 +729,6 @@ Public Class frmMain
 
     Private Function Set_ICD10() As Integer
 
-        Dim strData As String = ""
-
         Dim objCSVFile As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Dim strICDFile As String
         Dim aryList() As String
@@ -793,16 +763,16 @@ Public Class frmMain
     End Function
 
     Private Function Set_Ka_Data() As Integer
-        Dim intRtn As Integer
+        Dim i As Integer
 
         Try
             ' ORCA診療科コンボに登録
             intORCAKaCount = ORCA_Get_Ka_Data()
             If intORCAKaCount > 0 Then
                 cmbKa.Items.Clear()
-                For intRtn = 1 To intORCAKaCount
-                    cmbKa.Items.Add(strORCAKaCode(intRtn) & "-" & strORCAKaName(intRtn))
-                Next intRtn
+                For i = 1 To intORCAKaCount
+                    cmbKa.Items.Add(strORCAKaCode(i) & "-" & strORCAKaName(i))
+                Next i
 
             End If
 
