@@ -1,4 +1,4 @@
-''' <summary>Help issue: the About dialog and the update check.</summary>
+''' <summary>Help: the About dialog and the update check.</summary>
 Public Class HelpTests
 
     <Fact>

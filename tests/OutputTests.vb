@@ -1,6 +1,6 @@
 Imports NPOI.HSSF.UserModel
 
-''' <summary>CSV and print issues: the searched grid written through DGV2CSV and DGV2EXCEL.</summary>
+''' <summary>CSV and print: the searched grid written through DGV2CSV and DGV2EXCEL.</summary>
 Public Class OutputTests
 
     <Fact>

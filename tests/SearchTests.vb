@@ -1,4 +1,4 @@
-''' <summary>Search issue: frmMain's search over the stand-in database, the lookup dialog and the helpers.</summary>
+''' <summary>Search: frmMain's search over the stand-in database, the lookup dialog and the helpers.</summary>
 Public Class SearchTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Build issue: connection settings and queries against the stand-in ORCA database.</summary>
+''' <summary>Connection settings and queries against the stand-in ORCA database.</summary>
 Public Class SettingsTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Trial issue: the trial and pass dialog decides intUserComplet.</summary>
+''' <summary>The trial and pass dialog decides intUserComplet.</summary>
 Public Class TrialTests
 
     Private Shared Function Show_Pass(answer As Action(Of frmKaniPass)) As List(Of String)
